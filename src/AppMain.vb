@@ -4,7 +4,7 @@ Public NotInheritable Class AppMain
 	' Main entry point.
 	<STAThread()> _
 	Public Shared Sub Main()
-		' Turn on Windows XP visual stylees.
+		' Turn on Windows XP visual styles.
 		System.Windows.Forms.Application.EnableVisualStyles()
 		' Attach every handler before RunApplication, which raises these events while the
 		' application starts.
